@@ -105,10 +105,10 @@ Public Class MainForm
         Catch ex As Exception
             'デフォルト設定の書き込み
             StartPosition = FormStartPosition.CenterScreen
-            NumericUpDown1.Text = 0    'X
-            NumericUpDown2.Text = 0  'Y
-            NumericUpDown3.Text = MonitorWidth   '幅
-            NumericUpDown4.Text = MonitorHeight   '高さ
+            NumericUpDown1.Value = 0    'X
+            NumericUpDown2.Value = 0  'Y
+            NumericUpDown3.Value = MonitorWidth   '幅
+            NumericUpDown4.Value = MonitorHeight   '高さ
             TrackBar1.Value = 255   '透明度
             Dim regkey As Microsoft.Win32.RegistryKey
             regkey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("software\ValnoTo\SetWindowSize")
