@@ -92,6 +92,7 @@ Public Class MainForm
             NumericUpDown4.Value = regkey.GetValue("Height")   '高さ
             TrackBar1.Value = regkey.GetValue("Alpha")
             regkey.Close()
+            StartPosition = FormStartPosition.Manual   ' Mono centers after Load unless Manual
             Me.Top = Top
             Me.Left = Left
             ' Only 1 means topmost; any other stored value makes the window non-topmost.
