@@ -66,8 +66,7 @@ Public Class MainForm
         Dim MonitorWidth As Integer = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width
         Dim MonitorHeight As Integer = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height
         ' Maxima must be set before the stored values are assigned. A stored value above the
-        ' primary screen size throws, and the Catch then overwrites every saved setting with
-        ' defaults.
+        ' primary screen size (after a resolution change) is cut to it below.
         NumericUpDown1.Maximum = MonitorWidth
         NumericUpDown2.Maximum = MonitorHeight
         NumericUpDown3.Maximum = MonitorWidth
@@ -76,8 +75,8 @@ Public Class MainForm
         ' Alpha never goes below 25, so a target window can't become fully invisible. This must be
         ' set before the stored Alpha is assigned below.
         TrackBar1.Minimum = 25
+        Dim regkey As Microsoft.Win32.RegistryKey = Nothing
         Try
-            Dim regkey As Microsoft.Win32.RegistryKey
             ' 設定情報の読み出し
             regkey = Microsoft.Win32.Registry.CurrentUser
             ' OpenSubKey returns Nothing on first run, so the next GetValue throws and the Catch
@@ -86,10 +85,10 @@ Public Class MainForm
             Top = regkey.GetValue("Top")
             Left = regkey.GetValue("Left")
             fTopMost = regkey.GetValue("TopMost")
-            NumericUpDown1.Value = regkey.GetValue("X")   'X
-            NumericUpDown2.Value = regkey.GetValue("Y")   'Y
-            NumericUpDown3.Value = regkey.GetValue("Width")   '幅
-            NumericUpDown4.Value = regkey.GetValue("Height")   '高さ
+            NumericUpDown1.Value = Math.Min(CInt(regkey.GetValue("X")), MonitorWidth)   'X
+            NumericUpDown2.Value = Math.Min(CInt(regkey.GetValue("Y")), MonitorHeight)   'Y
+            NumericUpDown3.Value = Math.Min(CInt(regkey.GetValue("Width")), MonitorWidth)   '幅
+            NumericUpDown4.Value = Math.Min(CInt(regkey.GetValue("Height")), MonitorHeight)   '高さ
             TrackBar1.Value = regkey.GetValue("Alpha")
             regkey.Close()
             StartPosition = FormStartPosition.Manual   ' Mono centers after Load unless Manual
@@ -111,7 +110,7 @@ Public Class MainForm
             NumericUpDown3.Value = MonitorWidth   '幅
             NumericUpDown4.Value = MonitorHeight   '高さ
             TrackBar1.Value = 255   '透明度
-            Dim regkey As Microsoft.Win32.RegistryKey
+            If regkey IsNot Nothing Then regkey.Close()   ' a read above that threw left the key open
             regkey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("software\ValnoTo\SetWindowSize")
             regkey.SetValue("Top", Me.Top)
             regkey.SetValue("Left", Me.Left)
