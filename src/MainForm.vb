@@ -156,7 +156,7 @@ Public Class MainForm
         Dim bAlpha As Byte     ' 不透明度 (0で透明, 255で不透明になる)
 
         ' 新しい不透明度の設定
-        bAlpha = Byte.Parse(TrackBar1.Value)
+        bAlpha = TrackBar1.Value
 
         Dim lWindowLong As Integer
 
@@ -178,7 +178,7 @@ Public Class MainForm
     '
     ' 機能     カーソル位置のウィンドウハンドルを返す
     '----------------------------------------------------------------------------------------
-    Private Function GetFrameWindow(ByRef myPoint As POINT) As Integer
+    Private Function GetFrameWindow(ByRef myPoint As POINT) As IntPtr
 
         Dim hwndFrame As IntPtr
 
@@ -213,27 +213,27 @@ Public Class MainForm
         hWndTarget = GetFrameWindow(myPoint)
 
         ' Dropping on the desktop, the Program Manager window or this form itself does nothing.
-        If hWndTarget = DesktopHandle Or hWndTarget = lngDesktopHandle Or hWndTarget = Me.Handle.ToInt32 Then
+        If hWndTarget = DesktopHandle Or hWndTarget = lngDesktopHandle Or hWndTarget = Me.Handle Then
         Else
             'ここで、すべてのチェックボックスの状態を取得する
             If CheckBox3.CheckState = CheckState.Checked Then
                 ' With flags 67 the coordinates are ignored here; position and size are applied
                 ' only by the two calls below.
-                SetWindowPos(hWndTarget, -1, Convert.ToInt32(NumericUpDown1.Value), Convert.ToInt32(NumericUpDown2.Value), Convert.ToInt32(NumericUpDown3.Value), Convert.ToInt32(NumericUpDown4.Value), 67)   '常に手前
+                SetWindowPos(hWndTarget, -1, NumericUpDown1.Value, NumericUpDown2.Value, NumericUpDown3.Value, NumericUpDown4.Value, 67)   '常に手前
             Else
-                SetWindowPos(hWndTarget, -2, Convert.ToInt32(NumericUpDown1.Value), Convert.ToInt32(NumericUpDown2.Value), Convert.ToInt32(NumericUpDown3.Value), Convert.ToInt32(NumericUpDown4.Value), 67)
+                SetWindowPos(hWndTarget, -2, NumericUpDown1.Value, NumericUpDown2.Value, NumericUpDown3.Value, NumericUpDown4.Value, 67)
             End If
 
             If CheckBox1.CheckState = CheckState.Checked Then
                 ' 65 = SWP_NOSIZE + SWP_SHOWWINDOW, so this call moves the window without resizing
                 ' it.
-                SetWindowPos(hWndTarget, 0, Convert.ToInt32(NumericUpDown1.Value), Convert.ToInt32(NumericUpDown2.Value), Convert.ToInt32(NumericUpDown3.Value), Convert.ToInt32(NumericUpDown4.Value), 65)
+                SetWindowPos(hWndTarget, 0, NumericUpDown1.Value, NumericUpDown2.Value, NumericUpDown3.Value, NumericUpDown4.Value, 65)
             End If
 
             If CheckBox2.CheckState = CheckState.Checked Then
                 ' 66 = SWP_NOMOVE + SWP_SHOWWINDOW, so this call resizes the window without moving
                 ' it.
-                SetWindowPos(hWndTarget, 0, Convert.ToInt32(NumericUpDown1.Value), Convert.ToInt32(NumericUpDown2.Value), Convert.ToInt32(NumericUpDown3.Value), Convert.ToInt32(NumericUpDown4.Value), 66)
+                SetWindowPos(hWndTarget, 0, NumericUpDown1.Value, NumericUpDown2.Value, NumericUpDown3.Value, NumericUpDown4.Value, 66)
             End If
 
             If CheckBox4.CheckState = CheckState.Checked Then
