@@ -2,9 +2,6 @@ Imports Microsoft.VisualBasic.ControlChars
 Imports Microsoft.Win32
 
 Public Class MainForm
-    Dim MyFlag As Boolean
-    Dim TmpX As Short
-    Dim TmpY As Short
     Dim myPoint As POINT
     Dim hWndTarget As IntPtr
     Private hCursor As Integer ' 指定するカーソル
@@ -179,10 +176,6 @@ Public Class MainForm
     ' 機能     カーソル位置のウィンドウハンドルを返す
     '----------------------------------------------------------------------------------------
     Private Function GetFrameWindow(ByRef myPoint As POINT) As IntPtr
-
-        Dim hwndFrame As IntPtr
-
-        hwndFrame = FindWindowEx(0, 0, "Progman", "Program Manager")
 
         'クリック位置のウィンドウハンドルを取得する
         Dim hWndDesktop As IntPtr = GetDesktopWindow()
