@@ -199,14 +199,14 @@ Public Class MainForm
     Public Sub SetWindowSize()
         Dim DesktopHandle As IntPtr
 
-        Dim lngDesktopHandle As IntPtr = FindWindowEx(0, 0, "Progman", "Program Manager")
+        Dim ProgmanHandle As IntPtr = FindWindowEx(0, 0, "Progman", "Program Manager")
 
         GetCursorPos(myPoint)
         DesktopHandle = GetDesktopWindow()
         hWndTarget = GetFrameWindow(myPoint)
 
         ' Dropping on the desktop, the Program Manager window or this form itself does nothing.
-        If hWndTarget = DesktopHandle Or hWndTarget = lngDesktopHandle Or hWndTarget = Me.Handle Then
+        If hWndTarget = DesktopHandle Or hWndTarget = ProgmanHandle Or hWndTarget = Me.Handle Then
         Else
             'ここで、すべてのチェックボックスの状態を取得する
             If CheckBox3.CheckState = CheckState.Checked Then
